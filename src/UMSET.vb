@@ -9,7 +9,6 @@ Public Class UMSET
     Public Sub New()
         Dim ID As DataColumn = 売上明細.Columns.Add("ID", GetType(Integer))
         ID.AutoIncrement = True
-        ID.AutoIncrementSeed = 1
         売上明細.PrimaryKey = New DataColumn() {ID}
         売上明細.Columns.Add("金額", GetType(Integer))
         売上明細.Columns.Add("種類", GetType(String))
