@@ -39,6 +39,12 @@ Public Class PMSET
             MyBase.New(builder)
         End Sub
 
+        Public ReadOnly Property ID() As Integer
+            Get
+                Return Me("ID")
+            End Get
+        End Property
+
         Public ReadOnly Property 容量() As Integer
             Get
                 Return Me("容量")

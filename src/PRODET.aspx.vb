@@ -240,7 +240,7 @@ Public Class PRODET
             ' commits the new row.
             Dim drv As DataRowView = Session("sbview").AddNew
             drv.BeginEdit()
-            drv.Item("商品ID") = PVR.ID
+            drv.Item("商品ID") = PMR.ID
             drv.Item("商品名") = PVR.銘柄
             drv.Item("種類") = CAR.酒種
             drv.Item("容量") = PMR.容量
