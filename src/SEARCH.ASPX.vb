@@ -38,8 +38,6 @@ Public Class SEARCH
             KAKAKUIN(KAKAKU)
             SIZEIN(SIZE)
             Session("BFIL") = ""
-            Dim KTA(5) As Integer
-            Session("SX(5)") = KTA(5)
             AC = 1
             ' Sets SX(1) to SX(5) to 0, one flag per list: sake, serving, sweetness, price and
             ' size.
