@@ -109,8 +109,7 @@ Public Class REG
     End Sub
 
     Private Sub Check_ServerClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check.ServerClick
-        Dim ok As Boolean = True
-        If Me.IsValid = ok Then
+        If Me.IsValid Then
         End If
     End Sub
 
