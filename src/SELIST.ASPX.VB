@@ -85,9 +85,9 @@ Public Class SELIST
 
         Dim CON As Integer = SPI.Count
 
-        Dim strt As Integer = (PGRID.CurrentPageIndex * 10) + 1
+        Dim strt As Integer = (PGRID.CurrentPageIndex * PGRID.PageSize) + 1
 
-        Dim ende As Integer = ((PGRID.CurrentPageIndex + 1) * 10)
+        Dim ende As Integer = ((PGRID.CurrentPageIndex + 1) * PGRID.PageSize)
         If CON < ende Then
             ende = CON
         End If
