@@ -91,8 +91,8 @@ Public Class SELIST
         If CON < ende Then
             ende = CON
         End If
-        CNTL.Text = CStr(CON) & "件中、" _
-            & CStr(strt) & "～" _
-            & CStr(ende) & "件を表示"
+        CNTL.Text = CON & "件中、" _
+            & strt & "～" _
+            & ende & "件を表示"
     End Sub
 End Class
